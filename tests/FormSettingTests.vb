@@ -18,7 +18,6 @@ Public Class FormSettingTests
         Forms.FormSetting = Nothing
         Forms.Form1 = Nothing
         File.WriteAllText(configFile, savedConfig)
-        ConfigurationManager.RefreshSection("appSettings")
     End Sub
 
     <Fact>
