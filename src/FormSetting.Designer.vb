@@ -27,9 +27,9 @@ Partial Class FormSetting
         Me.LabelAddressPLC = New System.Windows.Forms.Label()
         Me.TextBoxPLCIp = New System.Windows.Forms.TextBox()
         Me.TextBoxPLCRack = New System.Windows.Forms.TextBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LabelPLCRack = New System.Windows.Forms.Label()
         Me.TextBoxPLCSlot = New System.Windows.Forms.TextBox()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.LabelPLCSlot = New System.Windows.Forms.Label()
         Me.ButtonSave = New System.Windows.Forms.Button()
         Me.TextBoxDBComm = New System.Windows.Forms.TextBox()
         Me.LabelDBComm = New System.Windows.Forms.Label()
@@ -76,15 +76,15 @@ Partial Class FormSetting
         Me.TextBoxPLCRack.Size = New System.Drawing.Size(34, 20)
         Me.TextBoxPLCRack.TabIndex = 4
         '
-        'Label1
+        'LabelPLCRack
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(225, 44)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(55, 20)
-        Me.Label1.TabIndex = 3
-        Me.Label1.Text = "Rack:"
+        Me.LabelPLCRack.AutoSize = True
+        Me.LabelPLCRack.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelPLCRack.Location = New System.Drawing.Point(225, 44)
+        Me.LabelPLCRack.Name = "LabelPLCRack"
+        Me.LabelPLCRack.Size = New System.Drawing.Size(55, 20)
+        Me.LabelPLCRack.TabIndex = 3
+        Me.LabelPLCRack.Text = "Rack:"
         '
         'TextBoxPLCSlot
         '
@@ -93,15 +93,15 @@ Partial Class FormSetting
         Me.TextBoxPLCSlot.Size = New System.Drawing.Size(34, 20)
         Me.TextBoxPLCSlot.TabIndex = 6
         '
-        'Label2
+        'LabelPLCSlot
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(320, 44)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(46, 20)
-        Me.Label2.TabIndex = 5
-        Me.Label2.Text = "Slot:"
+        Me.LabelPLCSlot.AutoSize = True
+        Me.LabelPLCSlot.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelPLCSlot.Location = New System.Drawing.Point(320, 44)
+        Me.LabelPLCSlot.Name = "LabelPLCSlot"
+        Me.LabelPLCSlot.Size = New System.Drawing.Size(46, 20)
+        Me.LabelPLCSlot.TabIndex = 5
+        Me.LabelPLCSlot.Text = "Slot:"
         '
         'ButtonSave
         '
@@ -211,9 +211,9 @@ Partial Class FormSetting
         Me.Controls.Add(Me.LabelDBComm)
         Me.Controls.Add(Me.ButtonSave)
         Me.Controls.Add(Me.TextBoxPLCSlot)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.LabelPLCSlot)
         Me.Controls.Add(Me.TextBoxPLCRack)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.LabelPLCRack)
         Me.Controls.Add(Me.TextBoxPLCIp)
         Me.Controls.Add(Me.LabelAddressPLC)
         Me.Controls.Add(Me.LabelPLC)
@@ -231,9 +231,9 @@ Partial Class FormSetting
     Friend WithEvents LabelAddressPLC As System.Windows.Forms.Label
     Friend WithEvents TextBoxPLCIp As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxPLCRack As System.Windows.Forms.TextBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelPLCRack As System.Windows.Forms.Label
     Friend WithEvents TextBoxPLCSlot As System.Windows.Forms.TextBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LabelPLCSlot As System.Windows.Forms.Label
     Friend WithEvents ButtonSave As System.Windows.Forms.Button
     Friend WithEvents TextBoxDBComm As System.Windows.Forms.TextBox
     Friend WithEvents LabelDBComm As System.Windows.Forms.Label
