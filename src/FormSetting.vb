@@ -53,9 +53,9 @@ Public Class FormSetting
         Dim conversion As Short
         conversion = Asc(e.KeyChar)
 
-        ' Only digits, backspace (8) and Ctrl+X (24) get through; any other key is replaced with
+        ' Only digits, backspace and Ctrl+X (24) get through; any other key is replaced with
         ' Chr(0).
-        If conversion < Asc("0") And conversion <> 24 And conversion <> 8 Then
+        If conversion < Asc("0") And conversion <> 24 And conversion <> Keys.Back Then
             conversion = 0
         ElseIf conversion > Asc("9") Then
             conversion = 0
@@ -67,7 +67,7 @@ Public Class FormSetting
         End If
 
         'check the length
-        If TextBoxDBComm.TextLength > 3 And conversion <> 8 Then
+        If TextBoxDBComm.TextLength > 3 And conversion <> Keys.Back Then
             conversion = 0
         End If
 
@@ -77,14 +77,14 @@ Public Class FormSetting
         Dim conversion As Short
         conversion = Asc(e.KeyChar)
 
-        If conversion < Asc("0") And conversion <> 24 And conversion <> 8 Then
+        If conversion < Asc("0") And conversion <> 24 And conversion <> Keys.Back Then
             conversion = 0
         ElseIf conversion > Asc("9") Then
             conversion = 0
         End If
 
         'check the length
-        If TextBoxPLCRack.TextLength > 0 And conversion <> 8 Then
+        If TextBoxPLCRack.TextLength > 0 And conversion <> Keys.Back Then
             conversion = 0
         End If
 
@@ -95,14 +95,14 @@ Public Class FormSetting
         Dim conversion As Short
         conversion = Asc(e.KeyChar)
 
-        If conversion < Asc("0") And conversion <> 24 And conversion <> 8 Then
+        If conversion < Asc("0") And conversion <> 24 And conversion <> Keys.Back Then
             conversion = 0
         ElseIf conversion > Asc("9") Then
             conversion = 0
         End If
 
         'check the length
-        If TextBoxPLCSlot.TextLength > 0 And conversion <> 8 Then
+        If TextBoxPLCSlot.TextLength > 0 And conversion <> Keys.Back Then
             conversion = 0
         End If
 
